@@ -213,10 +213,9 @@ Friend NotInheritable Class FrmConfig
                 Do
                     Line = MyReader.ReadLine()
 
-                    ' VB treats an empty line as equal to Nothing, so it is skipped without
-                    ' advancing i and every later field lands in the wrong slot. This is why the
-                    ' writer stores "NA" for empty values.
-                    If Line = Nothing Then
+                    ' Only the end of the file is skipped; an empty line (an empty source or
+                    ' destination) keeps its slot. The writer stores "NA" for the other empty values.
+                    If Line Is Nothing Then
 
                     Else
                         Select Case i
