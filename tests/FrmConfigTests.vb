@@ -94,6 +94,8 @@ Public Class FrmConfigTests
         Using dir As New Workdir()
             Dim files = {dir.NewFile("pva.exe"), dir.NewFile("projectx.jar"), dir.NewFile("eigene.exe")}, cfg = MyProject.Forms.FrmConfig
             cfg.Show()
+            ' Else Mono opens the folder of an earlier run, which is gone.
+            cfg.OpenFileDialog1.InitialDirectory = dir.Path
             Dim buttons = {cfg.btn_pvastrumento, cfg.btn_projectx, cfg.btn_benutzerdanwendung}
 
             For i = 0 To 2

@@ -64,9 +64,10 @@ Friend NotInheritable Class Workdir
             current(dialog) = answer
         End If
         ' An answer that leaves its dialog open (its folder tree still filling, say) is given
-        ' again on the next tick, for ten seconds at most.
+        ' again on the next tick, for ten seconds at most. It runs after the tick, so that a dialog
+        ' it opens is answered too.
         ticks += 1
-        If ticks > 100 Then dialog.Close() Else answer(dialog)
+        If ticks > 100 Then dialog.Close() Else dialog.BeginInvoke(answer, dialog)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
