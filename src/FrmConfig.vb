@@ -143,13 +143,13 @@ Friend NotInheritable Class FrmConfig
         Else
             If lst_anwendungsauswahl.SelectedIndex = 0 And lbl_pvastrumento.Text = Nothing Then
                 modusvalidieren = False
-            ElseIf Not FrmMain.IsPvaStrumentoTemplateExisting() Then
+            ElseIf lst_anwendungsauswahl.SelectedIndex = 0 And Not FrmMain.IsPvaStrumentoTemplateExisting() Then
                 modusvalidieren = False
             Else
 
                 If lst_anwendungsauswahl.SelectedIndex = 1 And lbl_projectx.Text = Nothing Then
                     modusvalidieren = False
-                ElseIf lst_anwendungsauswahl.SelectedIndex = 2 And lbl_benutzerdanwendung.Text = Nothing And txt_benutzerdanwendung.Text = Nothing Then
+                ElseIf lst_anwendungsauswahl.SelectedIndex = 2 And (lbl_benutzerdanwendung.Text = Nothing Or txt_benutzerdanwendung.Text = Nothing) Then
                     modusvalidieren = False
                 End If
 

@@ -50,11 +50,12 @@ Public Class FrmConfigTests
         End Using
     End Sub
 
-    ' Issue 3: empty source and destination lines keep their slots.
+    ' Issue 3: empty source and destination lines keep their slots. ProjectX needs no template.
     <Fact>
     Public Sub Ok_WithoutSourceAndDestinationReloadsEveryValueIntoItsField()
         Using dir As New Workdir()
             Dim px = dir.NewFile("projectx.jar"), cfg = MyProject.Forms.FrmConfig
+            IO.File.Delete("pvastrumento.tpl")
             cfg.Show()
             cfg.lbl_projectx.Text = px
             cfg.lst_anwendungsauswahl.SelectedIndex = 1
@@ -204,7 +205,13 @@ Public Class FrmConfigTests
             Assert.Same(cfg.TabPage2, cfg.TabControl1.SelectedTab)
 
             cfg.cbx_dvbviewer.Checked = False
+            cfg.lst_anwendungsauswahl.SelectedIndex = 2
+            cfg.txt_benutzerdanwendung.Text = "%qp"
+            Assert.Equal({ModusFehlt}, dir.Answering(Sub() cfg.btn_ok.PerformClick(), Click("OK")))
+
             IO.File.Delete("pvastrumento.tpl")
+            cfg.lbl_pvastrumento.Text = dir.NewFile("pva.exe")
+            cfg.lst_anwendungsauswahl.SelectedIndex = 0
             cfg.TabControl1.SelectTab(cfg.TabPage1)
             Assert.Equal({ModusFehlt}, dir.Answering(Sub() cfg.btn_ok.PerformClick(), Click("OK")))
             Assert.Same(cfg.TabPage2, cfg.TabControl1.SelectedTab)
