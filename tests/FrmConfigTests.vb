@@ -3,7 +3,6 @@ Public Class FrmConfigTests
     Private Const PfadFehlt As String = "Konfiguration unvollständig (Pfad nicht ausgewählt)!"
     Private Const ModusFehlt As String = "Konfiguration unvollständig (keine Dateiendung, anschließende Aktion oder falsche Anwendung ausgewählt)!"
 
-    ' J2
     <Fact>
     Public Sub Load_RestoresTheFileIntoBothForms()
         Using dir As New Workdir()
@@ -50,7 +49,7 @@ Public Class FrmConfigTests
         End Using
     End Sub
 
-    ' Issue 3: empty source and destination lines keep their slots. ProjectX needs no template.
+    ' Empty source and destination lines keep their slots. ProjectX needs no template.
     <Fact>
     Public Sub Ok_WithoutSourceAndDestinationReloadsEveryValueIntoItsField()
         Using dir As New Workdir()
@@ -71,7 +70,6 @@ Public Class FrmConfigTests
         End Using
     End Sub
 
-    ' J3
     <Fact>
     Public Sub ChooseFolder_PutsTheChosenFolderIntoItsLabel()
         Using dir As New Workdir()
@@ -89,7 +87,6 @@ Public Class FrmConfigTests
         End Using
     End Sub
 
-    ' J4
     <Fact>
     Public Sub ChooseApplication_PutsTheChosenFileIntoItsLabel()
         Using dir As New Workdir()
@@ -108,7 +105,6 @@ Public Class FrmConfigTests
         End Using
     End Sub
 
-    ' J5
     <Fact>
     Public Sub Arguments_ReplaceThePlaceholdersAndShowTheResult()
         Using dir As New Workdir()
@@ -131,7 +127,6 @@ Public Class FrmConfigTests
         End Using
     End Sub
 
-    ' J6
     <Fact>
     Public Sub ModeOptions_EnableTheirLists()
         Using dir As New Workdir()
@@ -147,7 +142,7 @@ Public Class FrmConfigTests
         End Using
     End Sub
 
-    ' J1 and J7: the main window's button opens the dialog; its OK saves and hands on.
+    ' The main window's button opens the dialog; its OK saves and hands on.
     <Fact>
     Public Sub Ok_SavesAValidConfigurationAndHandsItToTheMainWindow()
         Using dir As New Workdir()
@@ -220,7 +215,6 @@ Public Class FrmConfigTests
         End Using
     End Sub
 
-    ' J8
     <Fact>
     Public Sub PathMenu_CopiesAndClearsTheLabelItWasOpenedOn()
         Using dir As New Workdir()
@@ -243,7 +237,6 @@ Public Class FrmConfigTests
         End Using
     End Sub
 
-    ' J9
     <Fact>
     Public Sub Clear_EmptiesEveryPathAndIsOffOnTheModeTab()
         Using dir As New Workdir()
